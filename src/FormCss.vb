@@ -29,6 +29,7 @@ Public Class FormCss
         dialog.Filter = "Documento de html (*.html)|*.html"
         If dialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             path = dialog.FileName
+            activePath = path
             Try
                 VisorHtml.Show()
             Catch ex As Exception

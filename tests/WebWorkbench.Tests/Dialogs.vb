@@ -36,6 +36,14 @@ Public Module Dialogs
         Controls(dialog).OfType(Of Button)().First(Function(b) texts.Contains(b.Text)).PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' What a window manager does when a person clicks a window. Xvfb runs none, so Form.Activate
+    ''' changes nothing there; the form is told directly.
+    ''' </summary>
+    Public Sub Activate(window As Form)
+        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(window, {EventArgs.Empty})
+    End Sub
+
     Public Function Controls(parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controls(c)))
     End Function
