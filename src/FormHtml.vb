@@ -58,7 +58,7 @@ Public Class FormHtml
                 If Not visorIsClosed Then VisorHtml.actualizar()
             ElseIf sfd.FilterIndex = 2 Then
                 Dim nuevaForm As New FormCss With {
-                    .path = sfd.FileName,
+                    .pathCss = sfd.FileName,
                     .Text = Programa & " - " & IO.Path.GetFileName(sfd.FileName)
                 }
                 openedForms += 1
@@ -211,8 +211,9 @@ Public Class FormHtml
         ' lastText is first set. Unchanged text neither saves nor refreshes the viewer.
         If Not RichTextBox1.Text = lastText Then
             ' enuso is True only while a file is being loaded into the box, so loading does not
-            ' rewrite the file it came from.
-            If Not enuso Then
+            ' rewrite the file it came from. The first window has no file until Guardar como or
+            ' Abrir documento gives it one, and keeps its text until then.
+            If Not enuso And Not path = "" Then
                 guardarHTML()
             End If
             lastText = RichTextBox1.Text

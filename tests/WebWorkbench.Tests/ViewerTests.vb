@@ -66,6 +66,8 @@ Public Class ViewerTests
 
         AnswerFile(NewFile("otro.css", "h1 {}"))
         css.OpenCssToolStrip.PerformClick()
+        Assert.Equal("h1 {}", css.RichTextBox1.Text)
+        Assert.Equal(Programa & " - otro.css", css.Text)
         Assert.Equal("", css.path)
         Assert.False(css.PosicionarVentanasToolStripButton.Visible)
         Assert.False(css.OpenInNavigator.Visible)
