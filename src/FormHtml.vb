@@ -123,6 +123,7 @@ Public Class FormHtml
         }
         If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             path = ofd.FileName
+            activePath = path
             Me.Text = Programa & " - " & IO.Path.GetFileName(ofd.FileName)
             ' Blocks the save-on-edit in TextChanged while the file's own content is put into the
             ' box.
@@ -144,6 +145,7 @@ Public Class FormHtml
         sfd.Filter = htmlFilter + "|Documento de texto (*.txt)|*.txt"
         If sfd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             path = sfd.FileName
+            activePath = path
             Me.Text = Programa & " - " & IO.Path.GetFileName(sfd.FileName)
             guardarHTML()
             ' Saving as makes the current text the restore point.

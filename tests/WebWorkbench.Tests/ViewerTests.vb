@@ -20,18 +20,24 @@ Public Class ViewerTests
 
     <Fact>
     Public Sub ViewerShowsTheWindowsPageAndFollowsItsTitle()
-        Dim editor = OpenWindow("hola.html", "<html><title>Hola</title></html>")
-        editor.AbrirVisorHTML.PerformClick()
+        AnswerFile(NewFile("hola.html", "<html><title>Hola</title></html>"))
+        first.AbrirHTML.PerformClick()
+        first.AbrirVisorHTML.PerformClick()
         Assert.False(visorIsClosed)
         Assert.True(Viewer().Visible)
         Assert.Equal("Web Workbench - Hola", Viewer().Text)
 
-        editor.RichTextBox1.Text = "<html><title>Adiós</title></html>"
+        first.RichTextBox1.Text = "<html><title>Adiós</title></html>"
         Assert.Equal("Web Workbench - Adiós", Viewer().Text)
 
-        File.WriteAllText(editor.path, "<p>sin titulo</p>")
+        File.WriteAllText(first.path, "<p>sin titulo</p>")
         Viewer().Button1.PerformClick()
         Assert.Equal("Web Workbench", Viewer().Text)
+
+        AnswerFile(Path.Combine(folder, "copia.html"))
+        first.Guardarcomo.PerformClick()
+        first.RichTextBox1.Text = "<title>Copia</title>"
+        Assert.Equal("Web Workbench - Copia", Viewer().Text)
     End Sub
 
     <Fact>
