@@ -242,7 +242,7 @@ Public Class EditorTests
         first.cortarToolStripMenuItem.PerformClick()
         Assert.Equal("un", box.Text)
         first.PegarToolStripMenuItem.PerformClick()
-        Assert.Equal("uno" & "un", box.Text)
+        Assert.Equal("unoun", box.Text)
     End Sub
 
     <Fact>

@@ -25,7 +25,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartOpensTheHtmlEditorWithTheGenericBrowserButton()
-        Dispose()
+        ForgetBrowsers()
         Dim seen = StartAndRead()
         Assert.Equal("Editor de Html", seen.Form.Label1.Text)
         Assert.NotNull(seen.Icon)
@@ -57,7 +57,7 @@ Public Class StartTests
         Assert.Equal("<p>&amp; &Aring; &aacute canción</p>", HtmlToAcent("<p>&amp; &Aring; &aacute canción</p>"))
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Private Sub ForgetBrowsers() Implements IDisposable.Dispose
         Registry.CurrentUser.DeleteSubKeyTree(Clients, False)
         Registry.LocalMachine.DeleteSubKeyTree(Clients, False)
     End Sub
