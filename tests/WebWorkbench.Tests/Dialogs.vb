@@ -60,6 +60,9 @@ Public MustInherit Class FormsTest
 
     Protected Sub New()
         Directory.CreateDirectory(folder)
+        ' Mono's file dialogs fall back to the desktop when the folder they used last is gone, and
+        ' stop on a message box first when that is missing too.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         openedForms = 1
         visorIsClosed = True
         activePath = ""
