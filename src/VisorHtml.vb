@@ -19,9 +19,14 @@ Public Class VisorHtml
     ''' </summary>
     Public Sub actualizar()
         ' activePath is read at each call, so the main document can change the target before
-        ' refreshing.
+        ' refreshing. The page loads after Navigate returns; its title is read once it has loaded.
         Me.WebBrowser1.Navigate(activePath)
-        ' Actualizar el titulo del formulario
+    End Sub
+
+    ''' <summary>
+    ''' Actualizar el titulo del formulario cuando la pagina ha terminado de cargar
+    ''' </summary>
+    Private Sub WebBrowser1_DocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
         If Me.WebBrowser1.Document.Title = "" Then
             Me.Text = Programa
         Else

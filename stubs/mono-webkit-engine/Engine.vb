@@ -2,10 +2,11 @@
 ' assembly mono-webkit and creates Mono.WebKit.WebBrowser (../mono-webkit) when
 ' MONO_BROWSER_ENGINE=webkit; that class is this Engine with the one IWebBrowser event that Visual
 ' Basic cannot declare. It draws nothing: PageNavigation.Go reads the local file that the url
-' names and raises the load events that make WebBrowser.Document ready, and its PageDocument gives
-' the page's <title>. Members that nothing calls throw NotImplementedException.
+' names and, as a real engine does, raises the load events that make WebBrowser.Document ready only
+' once the caller's message loop runs again; its PageDocument gives the page's <title>. Members that nothing calls throw NotImplementedException.
 Imports System.Net
 Imports System.Text.RegularExpressions
+Imports System.Threading
 Imports Mono.WebBrowser
 Imports Mono.WebBrowser.DOM
 
@@ -150,8 +151,8 @@ Namespace Mono.WebKit
             Throw New NotImplementedException()
         End Sub
         ''' <summary>
-        ''' Reads the local file that url names, then raises the load events with a document that
-        ''' holds its title. A url that names no file loads an empty page.
+        ''' Reads the local file that url names, then posts the load events with a document that
+        ''' holds its title to the caller's message loop. A url that names no file loads an empty page.
         ''' </summary>
         Public Sub Go(url As String) Implements INavigation.Go
             currentUrl = url
@@ -162,7 +163,8 @@ Namespace Mono.WebKit
                 Dim found = Regex.Match(IO.File.ReadAllText(url), "<title[^>]*>(.*?)</title>", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
                 If found.Success Then title = WebUtility.HtmlDecode(found.Groups(1).Value).Trim()
             End If
-            owner.Loaded(uri, New PageDocument(title))
+            Dim page As New PageDocument(title)
+            SynchronizationContext.Current.Post(Sub(state) owner.Loaded(uri, page), Nothing)
         End Sub
         Public Sub Go(url As String, flags As LoadFlags) Implements INavigation.Go
             Throw New NotImplementedException()

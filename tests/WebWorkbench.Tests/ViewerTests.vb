@@ -11,6 +11,12 @@ Public Class ViewerTests
         Return Opened(Of VisorHtml)().Single()
     End Function
 
+    ''' <summary>The viewer's caption once the pages sent to it have loaded.</summary>
+    Private Function Title() As String
+        Application.DoEvents()
+        Return Viewer().Text
+    End Function
+
     ''' <summary>Abrir documento en nueva ventana from the first window, answered with an HTML file.</summary>
     Private Function OpenWindow(name As String, text As String) As FormHtml
         AnswerFile(NewFile(name, text))
@@ -23,21 +29,23 @@ Public Class ViewerTests
         AnswerFile(NewFile("hola.html", "<html><title>Hola</title></html>"))
         first.AbrirHTML.PerformClick()
         first.AbrirVisorHTML.PerformClick()
+        ' Refreshed again before the first page has loaded.
+        Viewer().Button1.PerformClick()
         Assert.False(visorIsClosed)
         Assert.True(Viewer().Visible)
-        Assert.Equal("Web Workbench - Hola", Viewer().Text)
+        Assert.Equal("Web Workbench - Hola", Title())
 
         first.RichTextBox1.Text = "<html><title>Adiós</title></html>"
-        Assert.Equal("Web Workbench - Adiós", Viewer().Text)
+        Assert.Equal("Web Workbench - Adiós", Title())
 
         File.WriteAllText(first.path, "<p>sin titulo</p>")
         Viewer().Button1.PerformClick()
-        Assert.Equal("Web Workbench", Viewer().Text)
+        Assert.Equal("Web Workbench", Title())
 
         AnswerFile(Path.Combine(folder, "copia.html"))
         first.Guardarcomo.PerformClick()
         first.RichTextBox1.Text = "<title>Copia</title>"
-        Assert.Equal("Web Workbench - Copia", Viewer().Text)
+        Assert.Equal("Web Workbench - Copia", Title())
     End Sub
 
     <Fact>
@@ -45,10 +53,10 @@ Public Class ViewerTests
         Dim one = OpenWindow("uno.html", "<title>Uno</title>")
         Dim two = OpenWindow("dos.html", "<title>Dos</title>")
         two.AbrirVisorHTML.PerformClick()
-        Assert.Equal("Web Workbench - Dos", Viewer().Text)
+        Assert.Equal("Web Workbench - Dos", Title())
         Activate(one)
         Assert.Equal(one.path, activePath)
-        Assert.Equal("Web Workbench - Uno", Viewer().Text)
+        Assert.Equal("Web Workbench - Uno", Title())
         Viewer().Close()
         Assert.True(visorIsClosed)
     End Sub
@@ -61,14 +69,14 @@ Public Class ViewerTests
         Dim css = Opened(Of FormCss)().Single()
         AnswerFile(page)
         css.visorHtmlToolStrip.PerformClick()
-        Assert.Equal("Web Workbench - Pagina", Viewer().Text)
+        Assert.Equal("Web Workbench - Pagina", Title())
         Assert.Equal(Viewer().Location + New Size(417, 0), css.Location)
         Assert.True(css.PosicionarVentanasToolStripButton.Visible)
         Assert.True(css.OpenInNavigator.Visible)
 
         File.WriteAllText(page, "<title>Nueva</title>")
         css.RichTextBox1.AppendText(" p { color: red }")
-        Assert.Equal("Web Workbench - Nueva", Viewer().Text)
+        Assert.Equal("Web Workbench - Nueva", Title())
 
         AnswerFile(NewFile("otro.css", "h1 {}"))
         css.OpenCssToolStrip.PerformClick()
@@ -79,7 +87,7 @@ Public Class ViewerTests
         Assert.False(css.OpenInNavigator.Visible)
         File.WriteAllText(page, "<title>Otra</title>")
         css.RichTextBox1.AppendText(" h2 {}")
-        Assert.Equal("Web Workbench - Nueva", Viewer().Text)
+        Assert.Equal("Web Workbench - Nueva", Title())
     End Sub
 
     Private Function Centred() As Rectangle
