@@ -192,7 +192,7 @@ Public Class FormCss
             path = ""
             enuso = True
             Dim reader As New StreamReader(pathCss)
-            RichTextBox1.Text = HtmlToAcent(reader.ReadToEnd())
+            RichTextBox1.Text = reader.ReadToEnd()
             reader.Close()
             enuso = False
             PosicionarVentanasToolStripButton.Visible = False
