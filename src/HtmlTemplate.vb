@@ -66,6 +66,7 @@ Public Class HtmlTemplate
             Me.cssButton.Enabled = False
             Me.csstextbox.Enabled = False
             Me.csstextbox.Text = ""
+            Me.cssFilename = ""
             Me.cssEnd.Enabled = False
         End If
     End Sub
