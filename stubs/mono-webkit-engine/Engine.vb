@@ -3,7 +3,8 @@
 ' MONO_BROWSER_ENGINE=webkit; that class is this Engine with the one IWebBrowser event that Visual
 ' Basic cannot declare. It draws nothing: PageNavigation.Go reads the local file that the url
 ' names and, as a real engine does, raises the load events that make WebBrowser.Document ready only
-' once the caller's message loop runs again; its PageDocument gives the page's <title>. Members that nothing calls throw NotImplementedException.
+' once the caller's message loop runs again; its PageDocument gives the page's <title>. Members
+' that nothing calls throw NotImplementedException.
 Imports System.Net
 Imports System.Text.RegularExpressions
 Imports System.Threading
