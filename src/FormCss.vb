@@ -4,7 +4,7 @@ Public Class FormCss
     Public path As String
     Public pathCss As String
     Public enuso As Boolean = False
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles RichTextBox1.TextChanged
+    Private Sub RichTextBox1_TextChanged(sender As Object, e As EventArgs) Handles RichTextBox1.TextChanged
         ' Assigning RichTextBox1.Text raises TextChanged, so callers set enuso while loading a
         ' file; otherwise the freshly loaded text would be written straight back to disk.
         If enuso = False Then
@@ -65,7 +65,7 @@ Public Class FormCss
     End Sub
     Private posicionarSwitch As Boolean
 
-    Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles PosicionarVentanasToolStripButton.Click
+    Private Sub PosicionarVentanasToolStripButton_Click(sender As Object, e As EventArgs) Handles PosicionarVentanasToolStripButton.Click
         ' posicionarSwitch starts False, so the first click gives the split-screen layout and
         ' later clicks alternate between the two layouts.
         If posicionarSwitch Then

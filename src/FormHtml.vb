@@ -208,7 +208,7 @@ Public Class FormHtml
         System.Diagnostics.Process.Start(path)
     End Sub
 
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles RichTextBox1.TextChanged
+    Private Sub RichTextBox1_TextChanged(sender As Object, e As EventArgs) Handles RichTextBox1.TextChanged
         ' VB string "=" treats Nothing as "", so an empty box does not count as a change before
         ' lastText is first set. Unchanged text neither saves nor refreshes the viewer.
         If Not RichTextBox1.Text = lastText Then
@@ -309,7 +309,7 @@ Public Class FormHtml
         RichTextBox1.Focus()
     End Sub
 
-    Private Sub deshacerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles cortarToolStripMenuItem.Click
+    Private Sub cortarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles cortarToolStripMenuItem.Click
         RichTextBox1.Cut()
     End Sub
 
@@ -317,11 +317,11 @@ Public Class FormHtml
         RichTextBox1.Copy()
     End Sub
 
-    Private Sub cortarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PegarToolStripMenuItem.Click
+    Private Sub PegarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PegarToolStripMenuItem.Click
         RichTextBox1.Paste()
     End Sub
 
-    Private Sub DeshacerToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles DeshacerToolStripMenuItem.Click
+    Private Sub DeshacerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeshacerToolStripMenuItem.Click
         RichTextBox1.Undo()
     End Sub
 
