@@ -26,7 +26,7 @@ Public Class FormCss
     End Sub
     Private Sub visorHtmlToolStrip_Click(sender As Object, e As EventArgs) Handles visorHtmlToolStrip.Click
         Dim dialog As OpenFileDialog = New OpenFileDialog()
-        dialog.Filter = "Documento de html (*.html)|*.html"
+        dialog.Filter = htmlFilter
         If dialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             path = dialog.FileName
             activePath = path

@@ -330,7 +330,7 @@ Public Class FormHtml
         ' The caret ends up at the start of the inserted text.
         Dim po = RichTextBox1.SelectionStart
         Dim ofd As New OpenFileDialog With {
-            .Filter = "Documento de css (*.css)|*.css"
+            .Filter = cssFilter
         }
         If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Inserts the absolute file path exactly as chosen.
